@@ -1,0 +1,5 @@
+Partial Public Class ConsultPro
+	Inherits System.Windows.Forms.Form
+#Region "Detritus"    
+#End Region    
+End Class
