@@ -25,7 +25,7 @@ Public Class About
         Finally
         End Try
         Dim cn As New OleDb.OleDbConnection
-        Dim dConnection As New ConsultPro.Connection
+        Dim dConnection As New Connection
         Dim cdCommand As New OleDb.OleDbCommand
         Dim drReader As OleDb.OleDbDataReader
 

@@ -8,7 +8,7 @@ Public Class Billing
     Private mUserID As Integer
     Private mDescription As String
     Private mRate As Integer
-    Private mNumberHours As Integer
+    Private mNumberHours As Double
     Private mNotes As String
     Private mBilled As Boolean
     Private mPaid As Boolean
@@ -67,12 +67,12 @@ Public Class Billing
         End Set
     End Property
 
-    Public Property NumberHours() As Integer
+    Public Property NumberHours() As Double
         Get
             NumberHours = mNumberHours
         End Get
 
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As Double)
             mNumberHours = Value
         End Set
     End Property

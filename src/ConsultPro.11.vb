@@ -82,7 +82,7 @@ Partial Public Class ConsultPro
         Try
             ' The icon file is looked up relative to the working directory. Any failure, including
             ' a missing file or no active form, is swallowed and the default icon stays.
-            Dim bmMe As New Bitmap(Image.FromFile("ConsultProHelpAbout2.ico"))
+            Dim bmMe As New Bitmap(Drawing.Image.FromFile("ConsultProHelpAbout2.ico"))
             Form.ActiveForm.Icon = Icon.FromHandle(bmMe.GetHicon)
         Catch
         Finally
@@ -223,7 +223,7 @@ Partial Public Class ConsultPro
                 ' culture that parses month first. For month 3 this gives "3/01/" followed by the
                 ' year.
                 dtReportStart.Text = Month(Now) & "/01/" & Year(Now)
-                dtReportEnd.Text = Now
+                dtReportEnd.Value = Now
             Case "Last Month"
                 ' Last Month starts on the first of the current month and steps back one month.
                 dtReportStart.Text = DateAdd(DateInterval.Month, -1, CDate(Month(Now) & "/01/" & Year(Now)))
@@ -233,12 +233,12 @@ Partial Public Class ConsultPro
             Case "All Not Previously Invoiced"
                 ' 120 months reaches ten years back from the first of this month.
                 dtReportStart.Text = DateAdd(DateInterval.Month, -120, CDate(Month(Now) & "/01/" & Year(Now)))
-                dtReportEnd.Text = Now
+                dtReportEnd.Value = Now
             Case "All"
                 ' This sets the same range as "All Not Previously Invoiced". This handler does not
                 ' tell the two apart.
                 dtReportStart.Text = DateAdd(DateInterval.Month, -120, CDate(Month(Now) & "/01/" & Year(Now)))
-                dtReportEnd.Text = Now
+                dtReportEnd.Value = Now
         End Select
     End Sub
 #End Region

@@ -39,7 +39,7 @@ Partial Public Class ConsultPro
         Dim u As New User
         Dim UserFound As Boolean = False
         ' The contact line appears only when the project has a user ID.
-        If Len(p1.UserID) > 0 Then
+        If p1.UserID > 0 Then
             u.UserID = p1.UserID
             u.GetUserInfo()
             UserFound = True
@@ -57,7 +57,7 @@ Partial Public Class ConsultPro
                 "black'>" & _
                 "Date: </span><span style='font-family:Arial'><span style='mso-tab-count:1'></span></span><b><span")
 
-        OutFile.WriteLine("style='font-size:8.0pt;font-family:""Arial"";mso-bidi-font-family:""Arial""; color:black()'>" & WeekdayName(Weekday(Now)) & ", " & MonthName(Month(Now)) & " " & Day(Now) & ", " & Year(Now) & "</span></b><b><span style='font-size:10.5pt;")
+        OutFile.WriteLine("style='font-size:8.0pt;font-family:""Arial"";mso-bidi-font-family:""Arial""; color:black()'>" & WeekdayName(Weekday(Now)) & ", " & MonthName(Month(Now)) & " " & DateAndTime.Day(Now) & ", " & Year(Now) & "</span></b><b><span style='font-size:10.5pt;")
         OutFile.WriteLine("font-family:""Arial"";mso-bidi-font-family:""Arial"";" & _
                 "color:black'><o:p></o:p></span>")
         OutFile.WriteLine("</b><br/><span style='font-size:8.0pt;")
@@ -156,7 +156,7 @@ Partial Public Class ConsultPro
                 End If
                 OutFile.WriteLine("</span></td>")
                 OutFile.WriteLine("<td><span style='font-size:8.0pt'>")
-                OutFile.WriteLine(Month(rs("BillDate")) & "/" & Day(rs("BillDate")) & "/" & Year(rs("BillDate")))
+                OutFile.WriteLine(Month(rs("BillDate")) & "/" & DateAndTime.Day(rs("BillDate")) & "/" & Year(rs("BillDate")))
                 OutFile.WriteLine("</span></td>")
                 OutFile.WriteLine("<td><span style='font-size:8.0pt'>")
                 ' Hours are rounded to two places both for display and for the running total. This

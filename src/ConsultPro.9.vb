@@ -189,6 +189,8 @@ Partial Public Class ConsultPro
         If Len(txtCompanyName.Text) = 0 Then
             Setup.SelectedTab = TabPage5
             strFirstTime = True
+            Dim objGetStarted As New GetStarted
+            objGetStarted.Show()
         Else
             strFirstTime = False
         End If
@@ -695,8 +697,8 @@ Partial Public Class ConsultPro
         cboReportingProjectIDs.SelectedIndex = -1
         cboDateRange.SelectedIndex = -1
         ' The report date range resets to today each time the reporting lists reload.
-        dtReportStart.Text = Now()
-        dtReportEnd.Text = Now()
+        dtReportStart.Value = Now()
+        dtReportEnd.Value = Now()
         chkMarkInvoiced.Checked = False
         chkMarkPaid.Checked = False
         ' This needs cboFormat to hold at least one item, otherwise setting index 0 throws.
@@ -711,9 +713,9 @@ Partial Public Class ConsultPro
         txtBillingHours.Text = ""
         txtBillingDescription.Text = ""
         txtBillingNotes.Text = ""
-        dtBillingDate.Text = Now()
-        dtPayDate.Text = Now()
-        dtBillingWorkPerf.Text = Now()
+        dtBillingDate.Value = Now()
+        dtPayDate.Value = Now()
+        dtBillingWorkPerf.Value = Now()
         chkBilled.Checked = False
         chkPaid.Checked = False
         lblBilling.Text = ""
