@@ -133,7 +133,7 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Public Sub ProjectIsSavedWithClientContactAndConsultantLoadedAndDeleted()
+    Public Sub ProjectIsSavedWithClientContactAndConsultantLoadedChangedAndDeleted()
         Ui.Run(Sub()
                    Dim main As ConsultPro.ConsultPro = Ui.StartTrial()
                    SaveClient(main, "Acme", "85")
@@ -164,6 +164,13 @@ Public Class RecordTests
                    Assert.Equal(#11/2/2026#, main.txtProjectStart.Value.Date)
                    Assert.Equal("$90.00", main.txtHourlyRate.Text)
                    Assert.Equal("phase one", main.txtProjectNotes.Text)
+
+                   main.txtProjectNotes.Text = "phase two"
+                   Ui.Answering(DialogResult.Yes, Sub() main.btnSaveProject.PerformClick())
+                   Assert.Equal(2, main.cboProject.Items.Count)
+                   Ui.Pick(main.cboProject, "Audit")
+                   Assert.Equal("phase two", main.txtProjectNotes.Text)
+                   Assert.Equal("Bolt", main.cboProjectClient.Text)
 
                    Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnProjectDelete.PerformClick())
                    Assert.Equal("The Project has been deleted.", said.Single())

@@ -11,15 +11,15 @@ Module Ui
     Private ReadOnly Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ''' <summary>
-    ''' Runs body on a new thread in a new working folder whose BROWSER records each file that
-    ''' is handed on to be opened (in opened.txt), then closes every form that is left.
+    ''' Runs body on a new thread in a new working folder whose BROWSER copies the file that is
+    ''' handed on to be opened to opened.html, then closes every form that is left.
     ''' </summary>
     Sub Run(ByVal body As Action)
         Dim dir As String = Path.Combine(Path.GetTempPath(), "consultpro-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Environment.CurrentDirectory = dir
         Dim browser As String = Path.Combine(dir, "browser.sh")
-        File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & Path.Combine(dir, "opened.txt") & """" & vbLf)
+        File.WriteAllText(browser, "#!/bin/sh" & vbLf & "cd """ & dir & """ && cat ""$1"" > opening && mv opening opened.html" & vbLf)
         System.Diagnostics.Process.Start("chmod", "+x " & browser).WaitForExit()
         Environment.SetEnvironmentVariable("BROWSER", browser)
         Dim failure As Exception = Nothing
