@@ -1,12 +1,12 @@
 Imports System.Reflection
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the program's forms as a user does: each test runs on a thread of its own, in a new
 ''' working folder (so a new ConsultPro.mdb), and message boxes are answered as they open.
 ''' </summary>
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Module Ui
     Private ReadOnly Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
