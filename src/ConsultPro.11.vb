@@ -21,6 +21,7 @@ Partial Public Class ConsultPro
         txtUserName.Text = ""
         txtPassword.Text = ""
         txtUserType.Text = ""
+        txtUserType.SelectedIndex = -1
         chkStatus.Checked = True
         txtUserNotes.Text = ""
         ' Clearing the ID label makes the next save treat the form as a new consultant and makes

@@ -682,6 +682,7 @@ Partial Public Class ConsultPro
         txtClientZip.Text = ""
         txtClientState.Text = ""
         txtClientStatus.Text = ""
+        txtClientStatus.SelectedIndex = -1
         txtClientTaxID.Text = ""
         txtDefaultRate.Text = ""
         txtClientNotes.Text = ""
@@ -709,7 +710,9 @@ Partial Public Class ConsultPro
     Private Sub ClearBilledItems()
         txtBillingDescription.Text = ""
         cboBillingProject.Text = ""
+        cboBillingProject.SelectedIndex = -1
         cboBillingUser.Text = ""
+        cboBillingUser.SelectedIndex = -1
         txtBillingHours.Text = ""
         txtBillingDescription.Text = ""
         txtBillingNotes.Text = ""
@@ -732,9 +735,11 @@ Partial Public Class ConsultPro
         txtProjectStart.Text = ""
         txtProjectEnd.Text = ""
         txtProjectType.Text = ""
+        txtProjectType.SelectedIndex = -1
         txtHourlyRate.Text = ""
         txtEstimate.Text = ""
         cboProjectUser.SelectedIndex = -1
+        cboProjectUser.Text = ""
         cboProjectUserIDs.SelectedIndex = -1
         txtProjectNotes.Text = ""
         lblProject.Text = ""

@@ -101,4 +101,17 @@ Public Class LicenseTests
                    Assert.Equal("Registered", about.lblTrialInfo.Text)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub UninstallHandsTheProductCodeToWindowsInstallerAndExits()
+        Dim info As New System.Diagnostics.ProcessStartInfo(GetType(License).Assembly.Location, "/u={0F1E2D3C-4B5A-6978-8796-A5B4C3D2E1F0}")
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        Using uninstall As System.Diagnostics.Process = System.Diagnostics.Process.Start(info)
+            Dim said As String = uninstall.StandardOutput.ReadToEnd()
+            uninstall.WaitForExit()
+            Assert.Equal(0, uninstall.ExitCode)
+            Assert.Contains("msiexec /x {0F1E2D3C-4B5A-6978-8796-A5B4C3D2E1F0}", said)
+        End Using
+    End Sub
 End Class
