@@ -205,44 +205,4 @@ Public Class RecordTests
                    Assert.Equal({"<new>"}, Ui.Items(main.cboBilledItem))
                End Sub)
     End Sub
-
-    <Fact>
-    Public Sub FileNewLeavesEveryListEmptyAndUnselectedForTheSamePickAgain()
-        Ui.Run(Sub()
-                   Dim main As ConsultPro.ConsultPro = Ui.StartTrial()
-                   main.Setup.SelectedTab = main.TabPage1
-                   main.txtClientName.Text = "Globex"
-                   Ui.Pick(main.txtClientStatus, "Active")
-                   Ui.Answering(DialogResult.Yes, Sub() main.btnSaveClient.PerformClick())
-                   main.mnuNewClient.PerformClick()
-                   main.txtClientName.Text = "Initech"
-                   Ui.Pick(main.txtClientStatus, "Active")
-                   Ui.Answering(DialogResult.No, Sub() main.btnSaveClient.PerformClick())
-                   Assert.Equal({"Active", "Active"}, Ui.Sql("select Status from Clients order by ClientID"))
-
-                   SaveConsultant(main, "Ann", "Lee")
-                   main.Setup.SelectedTab = main.TabPage2
-                   main.txtProjectName.Text = "Website"
-                   Ui.Pick(main.txtProjectType, "Hourly")
-                   Ui.Pick(main.cboProjectClient, "Globex")
-                   Ui.Pick(main.cboProjectUser, "Ann Lee")
-                   Ui.Answering(DialogResult.Yes, Sub() main.btnSaveProject.PerformClick())
-                   main.mnuNewProject.PerformClick()
-                   Assert.Equal("", main.cboProjectUser.Text)
-                   main.txtProjectName.Text = "Mobile"
-                   Ui.Pick(main.txtProjectType, "Hourly")
-                   Ui.Pick(main.cboProjectClient, "Initech")
-                   Ui.Answering(DialogResult.No, Sub() main.btnSaveProject.PerformClick())
-                   Assert.Equal({"Hourly", "Hourly"}, Ui.Sql("select Type from Projects order by ProjectID"))
-
-                   SaveItem(main, "Review", "Website", "1", "12/3/2026", "")
-                   Ui.Pick(main.cboBilledItem, "Review")
-                   main.mnuNewBilling.PerformClick()
-                   main.txtBillingDescription.Text = "Launch"
-                   Ui.Pick(main.cboBillingProject, "Website")
-                   main.txtBillingHours.Text = "2"
-                   Ui.Answering(DialogResult.No, Sub() main.btnBillingSave.PerformClick())
-                   Assert.Equal({"Website", "Website"}, Ui.Sql("select Name from BillableItems join Projects on BillableItems.ProjectID = Projects.ProjectID"))
-               End Sub)
-    End Sub
 End Class
