@@ -19,7 +19,7 @@ Public Class About
         ' icon.
         Try
             Dim aBitMap As New Bitmap(Image.FromFile("ConsultProIcon.ico"))
-            Me.ActiveForm.Icon = System.Drawing.Icon.FromHandle(aBitMap.GetHicon())
+            Me.Icon = System.Drawing.Icon.FromHandle(aBitMap.GetHicon())
 
         Catch
         Finally
@@ -62,6 +62,7 @@ Public Class About
 
             End While
         End If
+        drReader.Close()
 
     End Sub
 

@@ -217,6 +217,7 @@ Public Class Billing
             objCommand.Parameters.AddWithValue("@ItemID", mBillingID)
         End If
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
     ''' <summary>
     ''' Loads the row for BillingID into the fields. If no row matches, every field keeps its
@@ -279,5 +280,6 @@ Public Class Billing
         objCommand.CommandText = "delete from BillableItems where ItemID = " & mBillingID
 
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
 End Class

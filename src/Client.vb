@@ -242,6 +242,7 @@ Public Class Client
         End If
 
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
     ''' <summary>
     ''' Removes only the Clients row for ClientID. Contacts holding that ClientID are not touched by
@@ -259,5 +260,6 @@ Public Class Client
         objCommand.CommandText = "delete from Clients where ClientID = " & mClientID
 
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
 End Class

@@ -265,8 +265,8 @@ Partial Public Class ConsultPro
                     If cboSavedReports.SelectedIndex = "-1" Then intrptid = 0 Else intrptid = cboSavedReportsIDs.Items.Item(cboSavedReports.SelectedIndex)
                     ' The invoice name is the file name without ".html".
                     Invoice.AddInvoice(Replace(strfilename, ".html", ""), strfilename, intrptid)
+                    MsgBox("Your Invoice has been created.")
                 End If
-                MsgBox("Your Invoice has been created.")
                 LoadInvoices()
             Catch err As Exception
                 MsgBox("There was an error trying to generate your Invoice.  Error code:  " & err.Message)

@@ -117,10 +117,10 @@ Partial Public Class ConsultPro
         OutFile.WriteLine("<tr><td colspan=""2""><span style='font-size:8.0pt'><b>Billing Instructions:&nbsp;</span></td></tr>")
         OutFile.WriteLine("</table><br/><table width=""100%"">")
         OutFile.WriteLine("<tr><td><span style='font-size:8.0pt'><b>ID</span></td><td><span style='font-size:8.0pt'><b>By</span></td><td><span style='font-size:8.0pt'><b>Billed On</span></td><td><span style='font-size:8.0pt'><b>Qty</span></td><td><span style='font-size:8.0pt'><b>Rate</span></td><td><span style='font-size:8.0pt'><b>Amount</span></td><td><span style='font-size:8.0pt'><b>Description</span></td><td><span style='font-size:8.0pt'><b>Notes</span></td></tr>")
-        Dim monthlyTotal As Integer = 0
+        Dim monthlyTotal As Decimal = 0
         Dim numHours As Double = 0
         Dim estimateTotal As Double
-        Dim fee As Integer
+        Dim fee As Decimal
         Dim FixedOrHourly As String = "Hourly"
         Dim totalHours As Double = 0
         If rs.HasRows Then
@@ -178,9 +178,9 @@ Partial Public Class ConsultPro
                 End If
                 OutFile.WriteLine("</span></td>")
                 ' The fee uses the row's unrounded hours, not the rounded value shown in the Qty
-                ' column. For example, a rate of "$85.00" and 2 hours gives 170. It is held as a
-                ' whole number, which is why the total is printed with a literal ".00" after it.
-                fee = Replace(rs("HourlyRate"), "$", "") * rs("NumHours")
+                ' column. For example, a rate of "$85.00" and 1.25 hours gives 106.25. A row with
+                ' no rate adds nothing.
+                If Len(rs("HourlyRate")) > 0 Then fee = Replace(rs("HourlyRate"), "$", "") * rs("NumHours") Else fee = 0
                 monthlyTotal += fee
                 OutFile.WriteLine("<td><span style='font-size:8.0pt'>")
                 If FixedOrHourly = "Fixed" Then
@@ -220,11 +220,11 @@ Partial Public Class ConsultPro
         OutFile.WriteLine("<tr><td colspan=5 align=right><span style='font-size:8.0pt'><strong>Fees for this billing period:</strong></span></td>")
         OutFile.WriteLine("<td colspan=3 align=left><span style='font-size:8.0pt'>$")
         If FixedOrHourly = "Fixed" Then
-            OutFile.WriteLine(estimateTotal)
+            OutFile.WriteLine(estimateTotal.ToString("0.00"))
         Else
-            OutFile.WriteLine(monthlyTotal)
+            OutFile.WriteLine(monthlyTotal.ToString("0.00"))
         End If
-        OutFile.WriteLine(".00</span></td></tr>")
+        OutFile.WriteLine("</span></td></tr>")
         OutFile.WriteLine("<tr><td colspan=8>&nbsp;</td></tr>")
         OutFile.WriteLine("<tr><td colspan=8>&nbsp;</td></tr>")
         OutFile.WriteLine("<tr><td colspan=8>&nbsp;</td></tr>")
@@ -235,7 +235,8 @@ Partial Public Class ConsultPro
         OutFile.WriteLine("</table></html>")
 
         OutFile.Close()
-
+        rs.Close()
+        oConnection.CloseConnection()
 
     End Function
 

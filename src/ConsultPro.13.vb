@@ -13,9 +13,10 @@ Partial Public Class ConsultPro
         Dim i As Integer, j As Object, k As String, m As String, n As String
         Select Case e.KeyCode
             ' Without this exit, Backspace or Delete would remove the selected suggestion and the
-            ' completion would put it straight back, and moving the caret would refill the text.
-            ' Any other key, including Shift, runs the completion.
-            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right ' Exit if a delete, back or arrow key was pressed
+            ' completion would put it straight back, and moving the caret or releasing Shift after
+            ' a selection would refill the text and lose the caret. Any other key runs the
+            ' completion.
+            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
                 n = cboContact.Text     ' Store current text.
@@ -42,7 +43,7 @@ Partial Public Class ConsultPro
     Private Sub cboBillingProject_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBillingProject.KeyUp
         Dim i As Integer, j As Object, k As String, m As String, n As String
         Select Case e.KeyCode
-            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right ' Exit if a delete, back or arrow key was pressed
+            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
                 n = cboBillingProject.Text     ' Store current text.
@@ -63,7 +64,7 @@ Partial Public Class ConsultPro
     Private Sub cboBillingUser_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBillingUser.KeyUp
         Dim i As Integer, j As Object, k As String, m As String, n As String
         Select Case e.KeyCode
-            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right ' Exit if a delete, back or arrow key was pressed
+            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
                 n = cboBillingUser.Text     ' Store current text.
@@ -84,7 +85,7 @@ Partial Public Class ConsultPro
     Private Sub cboReportingProject_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboReportingProject.KeyUp
         Dim i As Integer, j As Object, k As String, m As String, n As String
         Select Case e.KeyCode
-            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right ' Exit if a delete, back or arrow key was pressed
+            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
                 n = cboReportingProject.Text     ' Store current text.
@@ -105,7 +106,7 @@ Partial Public Class ConsultPro
     Private Sub cboContactClient_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboContactClient.KeyUp
         Dim i As Integer, j As Object, k As String, m As String, n As String
         Select Case e.KeyCode
-            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right ' Exit if a delete, back or arrow key was pressed
+            Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
                 n = cboContactClient.Text     ' Store current text.

@@ -15,7 +15,9 @@ Partial Public Class ConsultPro
             Try
                 ' A missing or unreadable logo file leaves the picture box as it was, because the
                 ' empty Catch drops the error.
+                Dim oldLogo As Image = pbLogo.Image
                 pbLogo.Image = Image.FromFile(txtLogo.Text)
+                If oldLogo IsNot Nothing Then oldLogo.Dispose()
                 ' Images taller than 160 or wider than 240 are zoomed to fit while keeping their
                 ' shape. For example, 480x320 is scaled down by half. Smaller images are shown at
                 ' their own size.
@@ -51,7 +53,9 @@ Partial Public Class ConsultPro
         txtZip.Text = objMyCompany.Zip
         txtLogo.Text = objMyCompany.Logo
         Try
+            Dim oldLogo As Image = pbLogo.Image
             pbLogo.Image = Image.FromFile(txtLogo.Text)
+            If oldLogo IsNot Nothing Then oldLogo.Dispose()
         Catch
         Finally
         End Try
@@ -228,7 +232,9 @@ Partial Public Class ConsultPro
         ' This runs even when the dialog is cancelled, which reloads whatever logo txtLogo already
         ' names.
         Try
+            Dim oldLogo As Image = pbLogo.Image
             pbLogo.Image = Image.FromFile(txtLogo.Text)
+            If oldLogo IsNot Nothing Then oldLogo.Dispose()
             If pbLogo.Image.Height > 160 Or pbLogo.Image.Width > 240 Then
                 pbLogo.SizeMode = PictureBoxSizeMode.Zoom
             Else

@@ -460,6 +460,7 @@ Public Class Contact
             objCommand.Parameters.AddWithValue("@ContactID", mContactID)
         End If
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
     ''' <summary>
     ''' Removes only the Contacts row for ContactID. A missing row raises no error.
@@ -476,5 +477,6 @@ Public Class Contact
         objCommand.CommandText = "delete from Contacts where ContactID = " & mContactID
 
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
 End Class

@@ -19,7 +19,7 @@ Public Class GetStarted
         RichTextBox1.Text = RichTextBox1.Text & "1.  Enter your company information under the Setup tab." & ControlChars.Lf
         RichTextBox1.Text = RichTextBox1.Text & "2.  Enter your clients and their information under the Client tab." & ControlChars.Lf
         RichTextBox1.Text = RichTextBox1.Text & "3.  Enter your project information under the Projects tab." & ControlChars.Lf
-        RichTextBox1.Text = RichTextBox1.Text & "4.  Enter "
+        RichTextBox1.Text = RichTextBox1.Text & "4.  Enter your billable hours under the Billing tab." & ControlChars.Lf
     End Sub
 
 

@@ -19,32 +19,32 @@ Public Class Invoice
         End Set
     End Property
 
-    Public Property DateGenerated() As Integer
+    Public Property DateGenerated() As String
         Get
             DateGenerated = mDateGenerated
         End Get
 
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As String)
             mDateGenerated = Value
         End Set
     End Property
 
-    Public Property FileName() As Integer
+    Public Property FileName() As String
         Get
             FileName = mFileName
         End Get
 
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As String)
             mFileName = Value
         End Set
     End Property
 
-    Public Property InvoiceCode() As Integer
+    Public Property InvoiceCode() As String
         Get
             InvoiceCode = mInvoiceCode
         End Get
 
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As String)
             mInvoiceCode = Value
         End Set
     End Property
@@ -84,5 +84,6 @@ Public Class Invoice
         objCommand.Parameters.AddWithValue("@ReportID", If(CStr(ReportID), ""))
 
         objCommand.ExecuteNonQuery()
+        objConnectionClass.CloseConnection()
     End Sub
 End Class

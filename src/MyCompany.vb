@@ -139,6 +139,7 @@ Public Class MyCompany
         cmm.Parameters.AddWithValue("@Zip", mzip & "")
         cmm.Parameters.AddWithValue("@Logo", mLogo & "")
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 
 End Class

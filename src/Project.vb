@@ -149,6 +149,7 @@ Public Class Project
         cmm.Connection = cnn
         cmm.CommandText = "delete from Projects where ProjectID = " & mProjectID
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 
     Public Sub SaveProjectInfo()
@@ -161,13 +162,16 @@ Public Class Project
         cmm.Connection = cnn
 
         If mProjectID = 0 Then
-            cmm.CommandText = "Insert into Projects (Name, ClientID, ContactID, StartDate, EndDate, Type, HourlyRate, Estimate, UserID, Notes) Values (?,'" & mClientID & "','" & mContactID & "','" & mStartDate & "','" & mEndDate & "',?,'" & mHourlyRate & "','" & mEstimate & "','" & mUserID & "',?)"
+            cmm.CommandText = "Insert into Projects (Name, ClientID, ContactID, StartDate, EndDate, Type, HourlyRate, Estimate, UserID, Notes) Values (?,'" & mClientID & "','" & mContactID & "',?,?,?,'" & mHourlyRate & "','" & mEstimate & "','" & mUserID & "',?)"
         Else
-            cmm.CommandText = "update Projects Set Name = ?, ClientID = '" & mClientID & "', ContactID = '" & mContactID & "', StartDate = '" & mStartDate & "', EndDate = '" & mEndDate & "', Type = ?, HourlyRate = '" & mHourlyRate & "', Estimate = '" & mEstimate & "', Notes = ?, UserID = '" & mUserID & "' Where ProjectID = " & mProjectID & ""
+            cmm.CommandText = "update Projects Set Name = ?, ClientID = '" & mClientID & "', ContactID = '" & mContactID & "', StartDate = ?, EndDate = ?, Type = ?, HourlyRate = '" & mHourlyRate & "', Estimate = '" & mEstimate & "', Notes = ?, UserID = '" & mUserID & "' Where ProjectID = " & mProjectID & ""
         End If
         cmm.Parameters.AddWithValue("@Name", mName & "")
+        cmm.Parameters.AddWithValue("@StartDate", mStartDate)
+        cmm.Parameters.AddWithValue("@EndDate", mEndDate)
         cmm.Parameters.AddWithValue("@Type", mType & "")
         cmm.Parameters.AddWithValue("@Notes", mNotes & "")
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 End Class

@@ -149,6 +149,7 @@ Public Class Report
         cmm.Connection = cnn
         cmm.CommandText = "delete from Reporting where ReportID = " & mReportID
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 
     Public Sub SaveReportInfo()
@@ -161,16 +162,19 @@ Public Class Report
         cmm.Connection = cnn
 
         If mReportID = 0 Then
-            cmm.CommandText = "Insert into Reporting (UserID, name, ClientID, ProjectID, DateRange, StartDate, EndDate, MarkInvoiced, MarkPaid, Format) Values ('" & mUserID & "',?,'" & mClientID & "','" & mProjectID & "',?,'" & mStartDate & "','" & mEndDate & "',?,?,?)"
+            cmm.CommandText = "Insert into Reporting (UserID, name, ClientID, ProjectID, DateRange, StartDate, EndDate, MarkInvoiced, MarkPaid, Format) Values ('" & mUserID & "',?,'" & mClientID & "','" & mProjectID & "',?,?,?,?,?,?)"
         Else
-            cmm.CommandText = "update Reporting Set name = ?, UserID = '" & mUserID & "', ClientID = '" & mClientID & "', ProjectID = '" & mProjectID & "', DateRange = ?, StartDate = '" & mStartDate & "', EndDate = '" & mEndDate & "', MarkInvoiced = ?, MarkPaid = ?, Format = ? Where ReportID = " & mReportID & ""
+            cmm.CommandText = "update Reporting Set name = ?, UserID = '" & mUserID & "', ClientID = '" & mClientID & "', ProjectID = '" & mProjectID & "', DateRange = ?, StartDate = ?, EndDate = ?, MarkInvoiced = ?, MarkPaid = ?, Format = ? Where ReportID = " & mReportID & ""
         End If
         cmm.Parameters.AddWithValue("@name", mname & "")
         cmm.Parameters.AddWithValue("@DateRange", mDateRange & "")
+        cmm.Parameters.AddWithValue("@StartDate", mStartDate)
+        cmm.Parameters.AddWithValue("@EndDate", mEndDate)
         cmm.Parameters.AddWithValue("@MarkInvoiced", mMarkInvoiced & "")
         cmm.Parameters.AddWithValue("@MarkPaid", mMarkPaid & "")
         cmm.Parameters.AddWithValue("@Format", mFormat & "")
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 
     Public Function RunReport() As OleDbDataReader
@@ -190,7 +194,7 @@ Public Class Report
         sQuery = sQuery & " and WorkPerf > DateValue(""" & DateAdd(DateInterval.Day, -1, mStartDate) & """) and WorkPerf < DateValue(""" & DateAdd(DateInterval.Day, 1, mEndDate) & """)"
 
         cmm.CommandText = sQuery
-        rst = cmm.ExecuteReader()
+        rst = cmm.ExecuteReader(CommandBehavior.CloseConnection)
         RunReport = rst
     End Function
 End Class

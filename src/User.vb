@@ -232,6 +232,7 @@ Public Class User
         cmm.Parameters.AddWithValue("@Status", mStatus & "")
         cmm.Parameters.AddWithValue("@Notes", mnotes & "")
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 
     Public Sub DeleteUser()
@@ -243,5 +244,6 @@ Public Class User
         cmm.Connection = cnn
         cmm.CommandText = "delete from Users where UserID = " & mUserID
         cmm.ExecuteNonQuery()
+        cncn.CloseConnection()
     End Sub
 End Class

@@ -117,7 +117,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader(Optional ByVal behavior As CommandBehavior = CommandBehavior.Default) As OleDbDataReader
-            Return New OleDbDataReader(ToSqlite().ExecuteReader(behavior))
+            Return New OleDbDataReader(ToSqlite(), behavior)
         End Function
 
         ''' <summary>
@@ -136,11 +136,16 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>
+    ''' Closing it also finishes its statement, so that closing the connection then closes the file.
+    ''' </summary>
     Public Class OleDbDataReader
+        Private ReadOnly mCommand As SqliteCommand
         Private ReadOnly mReader As SqliteDataReader
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
-            mReader = reader
+        Friend Sub New(ByVal command As SqliteCommand, ByVal behavior As CommandBehavior)
+            mCommand = command
+            mReader = command.ExecuteReader(behavior)
         End Sub
 
         Public ReadOnly Property HasRows() As Boolean
@@ -179,6 +184,7 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             mReader.Close()
+            mCommand.Dispose()
         End Sub
     End Class
 

@@ -33,7 +33,8 @@ Public Class InvoiceTests
     End Sub
 
     Friend Shared Function Generate(ByVal main As ConsultPro.ConsultPro) As String
-        Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnRunReport.PerformClick())
+        Dim said As List(Of String) = Nothing
+        Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnRunReport.PerformClick()))
         Assert.Equal("Your Invoice has been created.", said.Single())
         Return Directory.GetFiles(".", main.txtReportName.Text & "-*.html").Single()
     End Function
@@ -58,7 +59,8 @@ Public Class InvoiceTests
                    Define(main, "Monthly", "Acme", "Audit")
                    main.cboDateRange.SelectedItem = "Last Month"
                    main.chkMarkInvoiced.Checked = True
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnSaveReport.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnSaveReport.PerformClick()))
                    Assert.Equal("The report has been saved.", said.Single())
                    Assert.Equal("", main.txtReportName.Text)
 
@@ -77,7 +79,7 @@ Public Class InvoiceTests
                    Assert.True(main.chkMarkPaid.Checked)
                    Assert.Equal("Audit", main.cboReportingProject.Text)
 
-                   said = Ui.Answering(DialogResult.OK, Sub() main.btnDeleteReport.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnDeleteReport.PerformClick()))
                    Assert.Equal("The Report has been deleted.", said.Single())
                    Assert.Equal({"<new>"}, Ui.Items(main.cboSavedReports))
                End Sub)
@@ -117,6 +119,7 @@ Public Class InvoiceTests
                    Assert.Contains("11/30/2026", html)
                    Assert.Contains("review note", html)
                    Assert.Contains("$170.00", html)
+                   Assert.Contains("$127.50", html)
                    Assert.Contains("Draft", html)
                    Assert.Matches("'>\s*1\.5\s*</span>", html)
                    Assert.Contains("draft note", html)
@@ -125,7 +128,7 @@ Public Class InvoiceTests
                    Assert.DoesNotContain("Too late", html)
                    Assert.DoesNotContain("Elsewhere", html)
                    Assert.Matches("Total Hours[^$]*>\s*3.5\s*<", html)
-                   Assert.Matches("(?s)Fees for this billing period:.*\$\s*298\s*\.00", html)
+                   Assert.Matches("(?s)Fees for this billing period:.*\$\s*297\.50", html)
 
                    Assert.Equal({Path.GetFileNameWithoutExtension(invoice)}, Ui.Items(main.cboInvoice))
                    Assert.Equal(html, Opened())

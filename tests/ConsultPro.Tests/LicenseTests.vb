@@ -94,7 +94,7 @@ Public Class LicenseTests
         Ui.Run(Sub()
                    Ui.Sql("insert into SessionData (license, VerificationCode, State) values ('ABCDEFGHJKLMNPQR', 'CODE-1', 'Registered')")
                    Dim main As ConsultPro.ConsultPro = ShowMain()
-                   main.mnuAbout.PerformClick()
+                   Ui.ClosesTheDatabase(Sub() main.mnuAbout.PerformClick())
                    Dim about As About = Ui.OpenForm(Of About)()
                    Assert.Equal("ABCDEFGHJKLMNPQR", about.lblLicenseData.Text)
                    Assert.Equal("CODE-1", about.lblVerificationCode.Text)

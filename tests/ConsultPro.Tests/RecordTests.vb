@@ -50,7 +50,8 @@ Public Class RecordTests
                    main.txtClientCity.Text = "Boston"
                    main.txtClientTaxID.Text = "12-3456789"
                    main.txtDefaultRate.Text = "$85.00"
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.Yes, Sub() main.btnSaveClient.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.Yes, Sub() main.btnSaveClient.PerformClick()))
                    Assert.Equal("The Client has been updated.  Continue working with this Client data?", said.Single())
                    Assert.Equal(1, main.cboClients.Items.Count - 1)
 
@@ -68,7 +69,7 @@ Public Class RecordTests
                    Assert.Equal("Salem", main.txtClientCity.Text)
                    Assert.Contains("Acme", Ui.Items(main.cboProjectClient))
 
-                   said = Ui.Answering(DialogResult.OK, Sub() main.btnDelete.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnDelete.PerformClick()))
                    Assert.Equal({"Are you sure you want to delete Acme?", "The Client has been deleted."}, said)
                    Assert.Equal({"<new>"}, Ui.Items(main.cboClients))
                End Sub)
@@ -86,7 +87,7 @@ Public Class RecordTests
                    main.txtWorkPhone123.Text = "555"
                    main.txtWorkPhone4567.Text = "0100"
                    Ui.Pick(main.cboContactClient, "Acme")
-                   Ui.Answering(DialogResult.No, Sub() main.btnContactSave.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() Ui.Answering(DialogResult.No, Sub() main.btnContactSave.PerformClick()))
                    Assert.Equal("", main.txtFirstName.Text)
 
                    Ui.Pick(main.cboContactSelect, "Lee, Ann")
@@ -100,7 +101,8 @@ Public Class RecordTests
                    Ui.Pick(main.cboContactSelect, "Lee, Ann")
                    Assert.Equal("Salem", main.txtContactCity.Text)
 
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnContactDelete.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnContactDelete.PerformClick()))
                    Assert.Equal("The Contact has been deleted.", said.Single())
                    Assert.Equal({"<new>"}, Ui.Items(main.cboContactSelect))
                End Sub)
@@ -121,12 +123,13 @@ Public Class RecordTests
                    Assert.Equal("Bob", main.txtUserFirst.Text)
                    Assert.False(main.chkStatus.Checked)
                    main.txtUserMiddle.Text = "T"
-                   Ui.Answering(DialogResult.OK, Sub() main.btnSaveUser.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() Ui.Answering(DialogResult.OK, Sub() main.btnSaveUser.PerformClick()))
                    Assert.Equal(2, main.cboSelectUser.Items.Count)
                    Ui.Pick(main.cboSelectUser, "Ray, Bob")
                    Assert.Equal("T", main.txtUserMiddle.Text)
 
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnUserDelete.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnUserDelete.PerformClick()))
                    Assert.Equal("The user has been deleted.", said.Single())
                    Assert.Equal({"<new>"}, Ui.Items(main.cboSelectUser))
                End Sub)
@@ -153,7 +156,7 @@ Public Class RecordTests
                    main.txtProjectStart.Value = #11/2/2026#
                    main.txtHourlyRate.Text = "$90.00"
                    main.txtProjectNotes.Text = "phase one"
-                   Ui.Answering(DialogResult.No, Sub() main.btnSaveProject.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() Ui.Answering(DialogResult.No, Sub() main.btnSaveProject.PerformClick()))
                    Assert.Contains("Audit", Ui.Items(main.cboBillingProject))
                    Assert.Contains("Audit", Ui.Items(main.cboReportingProject))
 
@@ -172,7 +175,8 @@ Public Class RecordTests
                    Assert.Equal("phase two", main.txtProjectNotes.Text)
                    Assert.Equal("Bolt", main.cboProjectClient.Text)
 
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnProjectDelete.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnProjectDelete.PerformClick()))
                    Assert.Equal("The Project has been deleted.", said.Single())
                    Assert.Equal({"<new>"}, Ui.Items(main.cboProject))
                End Sub)
@@ -194,13 +198,14 @@ Public Class RecordTests
 
                    main.txtBillingHours.Text = "2.25"
                    main.chkPaid.Checked = True
-                   Ui.Answering(DialogResult.Yes, Sub() main.btnBillingSave.PerformClick())
+                   Ui.ClosesTheDatabase(Sub() Ui.Answering(DialogResult.Yes, Sub() main.btnBillingSave.PerformClick()))
                    Assert.Equal(2, main.cboBilledItem.Items.Count)
                    Ui.Pick(main.cboBilledItem, "Review")
                    Assert.Equal(2.25, CDbl(main.txtBillingHours.Text))
                    Assert.True(main.chkPaid.Checked)
 
-                   Dim said As List(Of String) = Ui.Answering(DialogResult.OK, Sub() main.btnBillingDelete.PerformClick())
+                   Dim said As List(Of String) = Nothing
+                   Ui.ClosesTheDatabase(Sub() said = Ui.Answering(DialogResult.OK, Sub() main.btnBillingDelete.PerformClick()))
                    Assert.Equal("The Billing Item has been deleted.", said.Single())
                    Assert.Equal({"<new>"}, Ui.Items(main.cboBilledItem))
                End Sub)

@@ -8,7 +8,9 @@ Public Class SetupTests
         Ui.Run(Sub()
                    Dim main As ConsultPro.ConsultPro = Ui.StartTrial()
                    Assert.Same(main.TabPage5, main.Setup.SelectedTab)
-                   Assert.StartsWith("Welcome to ConsultPro!", Ui.OpenForm(Of GetStarted)().RichTextBox1.Text)
+                   Dim tips As String = Ui.OpenForm(Of GetStarted)().RichTextBox1.Text
+                   Assert.StartsWith("Welcome to ConsultPro!", tips)
+                   Assert.EndsWith("tab." & vbLf, tips)
 
                    Using logo As New Bitmap(300, 200)
                        logo.Save("logo.png", Imaging.ImageFormat.Png)
@@ -17,7 +19,7 @@ Public Class SetupTests
                    main.txtAddress1.Text = "1 Main St"
                    main.txtZip.Text = "02110"
                    main.txtLogo.Text = "logo.png"
-                   main.btnSave.PerformClick()
+                   Ui.ClosesTheDatabase(Sub() main.btnSave.PerformClick())
                    Assert.Equal(PictureBoxSizeMode.Zoom, main.pbLogo.SizeMode)
                    Assert.Same(main.TabPage1, main.Setup.SelectedTab)
 

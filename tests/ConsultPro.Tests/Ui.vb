@@ -65,6 +65,17 @@ Module Ui
         Return texts
     End Function
 
+    ''' <summary>
+    ''' Runs action and checks that it leaves this folder's database closed: SQLite removes the
+    ''' -wal file as the last connection closes. What earlier steps left open is collected first.
+    ''' </summary>
+    Sub ClosesTheDatabase(ByVal action As Action)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        action()
+        Assert.False(File.Exists("ConsultPro.mdb-wal"), "The database was left open.")
+    End Sub
+
     ''' <summary>A user's pick in a combo box.</summary>
     Sub Pick(ByVal combo As ComboBox, ByVal item As Object)
         combo.SelectedIndex = combo.Items.IndexOf(item)
