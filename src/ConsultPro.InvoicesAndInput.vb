@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.IO
 Imports System.Data.OleDb
 Imports System.Text.RegularExpressions
-Imports CrystalDecisions.Shared
 
 
 Partial Public Class ConsultPro

@@ -2,13 +2,8 @@ Imports System.Data.DataTable
 Imports System.Data.SqlDBType
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
-Imports System.Web.Mail
 Partial Public Class ConsultPro
     Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
 
     '****************************************************************************************
     'User Setup 

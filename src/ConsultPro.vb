@@ -1,3 +1,14 @@
+Option Strict Off
+Option Explicit On 
+Imports System
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Math
+Imports Microsoft.VisualBasic
+Imports System.data
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+
 Partial Public Class ConsultPro
     Inherits System.Windows.Forms.Form
 
