@@ -1,4 +1,4 @@
-Imports System.Data.oleDb
+Imports System.Data.OleDb
 Imports System.IO
 Partial Public Class ConsultPro
     Inherits System.Windows.Forms.Form
@@ -62,9 +62,9 @@ Partial Public Class ConsultPro
     End Function
 
     Public Function LoadBillingItems(ByVal clearit As Boolean)
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
 
         Dim objConnection As New Connection
 
@@ -128,9 +128,9 @@ Partial Public Class ConsultPro
     End Function
 
     Private Sub ConsultPro_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         objCnn = objConnection.OpenConnection
@@ -247,9 +247,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Public Sub LoadContacts(ByVal clearit As Boolean)
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
         Dim strFirst As String
         Dim strLast As String
@@ -297,9 +297,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Public Sub LoadUsers()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboSelectUser.Items.Clear()
@@ -329,9 +329,9 @@ Partial Public Class ConsultPro
 
 
     Public Sub LoadProjects(ByVal clearit As Boolean)
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboProject.Items.Clear()
@@ -371,9 +371,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Public Sub LoadReporting()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboSavedReports.Items.Clear()
@@ -407,9 +407,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Public Sub LoadInvoices()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         ' Invoices have no "<new>" entry and no ID list, so the pick list holds only the invoice
@@ -434,9 +434,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Public Sub LoadClients(ByVal clearit As Boolean)
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboClients.Items.Clear()
@@ -470,9 +470,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadContactClients()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboContactClient.Items.Clear()
@@ -496,9 +496,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadReportClients()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboReportingClients.Items.Clear()
@@ -522,9 +522,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadBillingProjects()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboBillingProject.Items.Clear()
@@ -548,9 +548,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadReportProjects()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboReportingProject.Items.Clear()
@@ -574,9 +574,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadBillingUsers()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboBillingUser.Items.Clear()
@@ -600,9 +600,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadProjectClients()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboProjectClient.Items.Clear()
@@ -626,9 +626,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadProjectContacts()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
 
@@ -654,9 +654,9 @@ Partial Public Class ConsultPro
     End Sub
 
     Private Sub LoadProjectUsers()
-        Dim objCnn As New oleDb.oleDbConnection
-        Dim objReader As oleDb.oleDbDataReader
-        Dim objCommand As New oleDb.oleDbCommand
+        Dim objCnn As New OleDb.OleDbConnection
+        Dim objReader As OleDb.OleDbDataReader
+        Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
 
         cboProjectUser.Items.Clear()

@@ -1,5 +1,5 @@
 Imports System.Data.DataTable
-Imports System.Data.SqlDBType
+Imports System.Data.SqlDbType
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Partial Public Class ConsultPro

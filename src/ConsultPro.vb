@@ -5,7 +5,7 @@ Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Math
 Imports Microsoft.VisualBasic
-Imports System.data
+Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
