@@ -10,7 +10,7 @@ Partial Public Class ConsultPro
     ''' this logic and must be kept in step with it.
     ''' </summary>
     Private Sub cboContact_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboContact.KeyUp
-        Dim i As Integer, j As Object, k As String, m As String, n As String
+        Dim intFoundAt As Integer, objSelectedItem As Object, strFullText As String, strSelectedText As String, strTyped As String
         Select Case e.KeyCode
             ' Without this exit, Backspace or Delete would remove the selected suggestion and the
             ' completion would put it straight back, and moving the caret or releasing Shift after
@@ -19,21 +19,21 @@ Partial Public Class ConsultPro
             Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
-                n = cboContact.Text     ' Store current text.
+                strTyped = cboContact.Text     ' Store current text.
                 ' FindString matches a prefix without regard to case and returns -1 when no item
                 ' matches, leaving the text untouched.
-                i = cboContact.FindString(n)      ' Find item that matches.
-                If i >= 0 Then          ' If a match was found.
-                    j = cboContact.Items.Item(i)     ' Get the matching item.
-                    k = CType(cboContact, ListControl).GetItemText(j)
+                intFoundAt = cboContact.FindString(strTyped)      ' Find item that matches.
+                If intFoundAt >= 0 Then          ' If a match was found.
+                    objSelectedItem = cboContact.Items.Item(intFoundAt)     ' Get the matching item.
+                    strFullText = cboContact.GetItemText(objSelectedItem)
                     ' The matched item starts with the typed text, so its display text is at least
                     ' as long and this cannot run past its end.
-                    m = k.Substring(n.Length)     ' Get remaining portion.
+                    strSelectedText = strFullText.Substring(strTyped.Length)     ' Get remaining portion.
                     ' Only the remainder comes from the item, so the user's casing is kept: typing
                     ' "ac" against "Acme" gives "acme" with "me" selected.
-                    cboContact.Text = n & m    ' Append remainder.
-                    cboContact.SelectionStart = n.Length    ' Select the appended text.
-                    cboContact.SelectionLength = m.Length
+                    cboContact.Text = strTyped & strSelectedText    ' Append remainder.
+                    cboContact.SelectionStart = strTyped.Length    ' Select the appended text.
+                    cboContact.SelectionLength = strSelectedText.Length
                 End If
         End Select
     End Sub
@@ -41,20 +41,20 @@ Partial Public Class ConsultPro
     ''' Same completion as cboContact_KeyUp.
     ''' </summary>
     Private Sub cboBillingProject_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBillingProject.KeyUp
-        Dim i As Integer, j As Object, k As String, m As String, n As String
+        Dim intFoundAt As Integer, objSelectedItem As Object, strFullText As String, strSelectedText As String, strTyped As String
         Select Case e.KeyCode
             Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
-                n = cboBillingProject.Text     ' Store current text.
-                i = cboBillingProject.FindString(n)      ' Find item that matches.
-                If i >= 0 Then          ' If a match was found.
-                    j = cboBillingProject.Items.Item(i)     ' Get the matching item.
-                    k = CType(cboBillingProject, ListControl).GetItemText(j)
-                    m = k.Substring(n.Length)     ' Get remaining portion.
-                    cboBillingProject.Text = n & m    ' Append remainder.
-                    cboBillingProject.SelectionStart = n.Length    ' Select the appended text.
-                    cboBillingProject.SelectionLength = m.Length
+                strTyped = cboBillingProject.Text     ' Store current text.
+                intFoundAt = cboBillingProject.FindString(strTyped)      ' Find item that matches.
+                If intFoundAt >= 0 Then          ' If a match was found.
+                    objSelectedItem = cboBillingProject.Items.Item(intFoundAt)     ' Get the matching item.
+                    strFullText = cboBillingProject.GetItemText(objSelectedItem)
+                    strSelectedText = strFullText.Substring(strTyped.Length)     ' Get remaining portion.
+                    cboBillingProject.Text = strTyped & strSelectedText    ' Append remainder.
+                    cboBillingProject.SelectionStart = strTyped.Length    ' Select the appended text.
+                    cboBillingProject.SelectionLength = strSelectedText.Length
                 End If
         End Select
     End Sub
@@ -62,20 +62,20 @@ Partial Public Class ConsultPro
     ''' Same completion as cboContact_KeyUp.
     ''' </summary>
     Private Sub cboBillingUser_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboBillingUser.KeyUp
-        Dim i As Integer, j As Object, k As String, m As String, n As String
+        Dim intFoundAt As Integer, objSelectedItem As Object, strFullText As String, strSelectedText As String, strTyped As String
         Select Case e.KeyCode
             Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
-                n = cboBillingUser.Text     ' Store current text.
-                i = cboBillingUser.FindString(n)      ' Find item that matches.
-                If i >= 0 Then          ' If a match was found.
-                    j = cboBillingUser.Items.Item(i)     ' Get the matching item.
-                    k = CType(cboBillingUser, ListControl).GetItemText(j)
-                    m = k.Substring(n.Length)     ' Get remaining portion.
-                    cboBillingUser.Text = n & m    ' Append remainder.
-                    cboBillingUser.SelectionStart = n.Length    ' Select the appended text.
-                    cboBillingUser.SelectionLength = m.Length
+                strTyped = cboBillingUser.Text     ' Store current text.
+                intFoundAt = cboBillingUser.FindString(strTyped)      ' Find item that matches.
+                If intFoundAt >= 0 Then          ' If a match was found.
+                    objSelectedItem = cboBillingUser.Items.Item(intFoundAt)     ' Get the matching item.
+                    strFullText = cboBillingUser.GetItemText(objSelectedItem)
+                    strSelectedText = strFullText.Substring(strTyped.Length)     ' Get remaining portion.
+                    cboBillingUser.Text = strTyped & strSelectedText    ' Append remainder.
+                    cboBillingUser.SelectionStart = strTyped.Length    ' Select the appended text.
+                    cboBillingUser.SelectionLength = strSelectedText.Length
                 End If
         End Select
     End Sub
@@ -83,20 +83,20 @@ Partial Public Class ConsultPro
     ''' Same completion as cboContact_KeyUp.
     ''' </summary>
     Private Sub cboReportingProject_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboReportingProject.KeyUp
-        Dim i As Integer, j As Object, k As String, m As String, n As String
+        Dim intFoundAt As Integer, objSelectedItem As Object, strFullText As String, strSelectedText As String, strTyped As String
         Select Case e.KeyCode
             Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
-                n = cboReportingProject.Text     ' Store current text.
-                i = cboReportingProject.FindString(n)      ' Find item that matches.
-                If i >= 0 Then          ' If a match was found.
-                    j = cboReportingProject.Items.Item(i)     ' Get the matching item.
-                    k = CType(cboReportingProject, ListControl).GetItemText(j)
-                    m = k.Substring(n.Length)     ' Get remaining portion.
-                    cboReportingProject.Text = n & m    ' Append remainder.
-                    cboReportingProject.SelectionStart = n.Length    ' Select the appended text.
-                    cboReportingProject.SelectionLength = m.Length
+                strTyped = cboReportingProject.Text     ' Store current text.
+                intFoundAt = cboReportingProject.FindString(strTyped)      ' Find item that matches.
+                If intFoundAt >= 0 Then          ' If a match was found.
+                    objSelectedItem = cboReportingProject.Items.Item(intFoundAt)     ' Get the matching item.
+                    strFullText = cboReportingProject.GetItemText(objSelectedItem)
+                    strSelectedText = strFullText.Substring(strTyped.Length)     ' Get remaining portion.
+                    cboReportingProject.Text = strTyped & strSelectedText    ' Append remainder.
+                    cboReportingProject.SelectionStart = strTyped.Length    ' Select the appended text.
+                    cboReportingProject.SelectionLength = strSelectedText.Length
                 End If
         End Select
     End Sub
@@ -104,20 +104,20 @@ Partial Public Class ConsultPro
     ''' Same completion as cboContact_KeyUp.
     ''' </summary>
     Private Sub cboContactClient_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboContactClient.KeyUp
-        Dim i As Integer, j As Object, k As String, m As String, n As String
+        Dim intFoundAt As Integer, objSelectedItem As Object, strFullText As String, strSelectedText As String, strTyped As String
         Select Case e.KeyCode
             Case Keys.Delete, Keys.Back, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.ShiftKey ' Exit if a delete, back, arrow, Home, End or Shift key was pressed
                 Exit Sub
             Case Else
-                n = cboContactClient.Text     ' Store current text.
-                i = cboContactClient.FindString(n)      ' Find item that matches.
-                If i >= 0 Then          ' If a match was found.
-                    j = cboContactClient.Items.Item(i)     ' Get the matching item.
-                    k = CType(cboContactClient, ListControl).GetItemText(j)
-                    m = k.Substring(n.Length)     ' Get remaining portion.
-                    cboContactClient.Text = n & m    ' Append remainder.
-                    cboContactClient.SelectionStart = n.Length    ' Select the appended text.
-                    cboContactClient.SelectionLength = m.Length
+                strTyped = cboContactClient.Text     ' Store current text.
+                intFoundAt = cboContactClient.FindString(strTyped)      ' Find item that matches.
+                If intFoundAt >= 0 Then          ' If a match was found.
+                    objSelectedItem = cboContactClient.Items.Item(intFoundAt)     ' Get the matching item.
+                    strFullText = cboContactClient.GetItemText(objSelectedItem)
+                    strSelectedText = strFullText.Substring(strTyped.Length)     ' Get remaining portion.
+                    cboContactClient.Text = strTyped & strSelectedText    ' Append remainder.
+                    cboContactClient.SelectionStart = strTyped.Length    ' Select the appended text.
+                    cboContactClient.SelectionLength = strSelectedText.Length
                 End If
         End Select
     End Sub
