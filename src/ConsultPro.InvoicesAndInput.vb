@@ -11,11 +11,11 @@ Partial Public Class ConsultPro
 
     ''' <summary>
     ''' Writes the HTML activity report for the selected reporting client, project and dates to
-    ''' strTempFileName. It can also mark the listed items as billed or paid, and it returns no
+    ''' strFileName. It can also mark the listed items as billed or paid, and it returns no
     ''' value.
     ''' </summary>
-    Private Function GenerateReportFile(ByVal strTempFileName As String, ByVal Format As String)
-        Dim rr As New Report
+    Private Function GenerateReportFile(ByVal strFileName As String, ByVal Format As String)
+        Dim rpt As New Report
         Dim conn As New OleDbConnection
         Dim oConnection As New Connection
         Dim sqlCommand As New OleDbCommand
@@ -23,29 +23,29 @@ Partial Public Class ConsultPro
         conn = oConnection.OpenConnection()
         sqlCommand.Connection = conn
 
-        rr.StartDate = dtReportStart.Text
-        rr.EndDate = dtReportEnd.Text
+        rpt.StartDate = dtReportStart.Text
+        rpt.EndDate = dtReportEnd.Text
         ' The ID combo must hold each ID at the same index as its name in the visible combo. With
         ' nothing selected, SelectedIndex is -1 and this line throws.
-        rr.ClientID = cboReportingClientsIDs.Items(cboReportingClients.SelectedIndex)
-        rr.ProjectID = cboReportingProjectIDs.Items(cboReportingProject.SelectedIndex)
-        Dim rs As OleDb.OleDbDataReader = rr.RunReport
+        rpt.ClientID = cboReportingClientsIDs.Items(cboReportingClients.SelectedIndex)
+        rpt.ProjectID = cboReportingProjectIDs.Items(cboReportingProject.SelectedIndex)
+        Dim rs As OleDb.OleDbDataReader = rpt.RunReport
 
         Dim OutFile As StreamWriter
-        Dim p1 As New Project
-        p1.ProjectID = cboReportingProjectIDs.Items(cboReportingProject.SelectedIndex)
-        p1.GetProjectInfo()
-        Dim u As New User
+        Dim objProject As New Project
+        objProject.ProjectID = cboReportingProjectIDs.Items(cboReportingProject.SelectedIndex)
+        objProject.GetProjectInfo()
+        Dim objUser As New User
         Dim UserFound As Boolean = False
         ' The contact line appears only when the project has a user ID.
-        If p1.UserID > 0 Then
-            u.UserID = p1.UserID
-            u.GetUserInfo()
+        If objProject.UserID > 0 Then
+            objUser.UserID = objProject.UserID
+            objUser.GetUserInfo()
             UserFound = True
         End If
 
         ' CreateText replaces any existing file at this path.
-        OutFile = File.CreateText(strTempFileName)
+        OutFile = File.CreateText(strFileName)
         OutFile.WriteLine("<html>")
         OutFile.WriteLine("<table border=""0"" cellpadding=""0"" width=""100%""><tr><td valign=""top"">")
         OutFile.WriteLine("<b><i><span style='font-size:10.0pt;font-family:""Arial"";mso-bidi-font-family:""Arial"";" & _
@@ -102,7 +102,7 @@ Partial Public Class ConsultPro
         OutFile.WriteLine("<tr><td></td><td>")
         OutFile.WriteLine("<br/>")
         If UserFound Then
-            OutFile.WriteLine("<b><i>Your contact is:</i></b><br/>&nbsp;" & u.FirstName & " " & u.LastName)
+            OutFile.WriteLine("<b><i>Your contact is:</i></b><br/>&nbsp;" & objUser.FirstName & " " & objUser.LastName)
         End If
         OutFile.WriteLine("</td></tr>")
 
@@ -110,7 +110,7 @@ Partial Public Class ConsultPro
 
         ' The PO number is the file name passed in, with ".html" removed. Any folder path in that
         ' name appears here as well.
-        OutFile.WriteLine("<td><span style='font-size:8.0pt'><b>Your PO #:&nbsp;</b> " & Replace(strTempFileName, ".html", "") & "</span><br/>&nbsp;")
+        OutFile.WriteLine("<td><span style='font-size:8.0pt'><b>Your PO #:&nbsp;</b> " & Replace(strFileName, ".html", "") & "</span><br/>&nbsp;")
         OutFile.WriteLine("</td></tr>")
 
         OutFile.WriteLine("<tr><td colspan=""2""><span style='font-size:8.0pt'><b>Billing Instructions:&nbsp;</span></td></tr>")
@@ -315,12 +315,12 @@ Partial Public Class ConsultPro
             ' the box as it was.
             If Len(txtHourlyRate.Text) = 0 Then
 
-                Dim c1 As New Client
-                c1.ClientID = cboProjectClientIDs.Items(cboProjectClient.SelectedIndex)
-                c1.GetClientInfo()
+                Dim objClient As New Client
+                objClient.ClientID = cboProjectClientIDs.Items(cboProjectClient.SelectedIndex)
+                objClient.GetClientInfo()
 
-                txtHourlyRate.Text = CDec(c1.Defaultrate).ToString("c")
-                c1 = Nothing
+                txtHourlyRate.Text = CDec(objClient.Defaultrate).ToString("c")
+                objClient = Nothing
             End If
         Catch
         Finally

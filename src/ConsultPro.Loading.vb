@@ -32,9 +32,9 @@ Partial Public Class ConsultPro
 
             ' This only happens on the first save after a start with no company name, and it moves
             ' the user on to the first tab.
-            If strFirstTime = True Then
+            If blnFirstTime = True Then
                 Setup.SelectedTab = TabPage1
-                strFirstTime = False
+                blnFirstTime = False
             End If
         End If
     End Sub
@@ -192,11 +192,11 @@ Partial Public Class ConsultPro
         'See if the company name is empty. This would mean the user hasn't put in setup info
         If Len(txtCompanyName.Text) = 0 Then
             Setup.SelectedTab = TabPage5
-            strFirstTime = True
+            blnFirstTime = True
             Dim objGetStarted As New GetStarted
             objGetStarted.Show()
         Else
-            strFirstTime = False
+            blnFirstTime = False
         End If
     End Sub
 
@@ -251,14 +251,14 @@ Partial Public Class ConsultPro
         Dim objReader As OleDb.OleDbDataReader
         Dim objCommand As New OleDb.OleDbCommand
         Dim objConnection As New Connection
-        Dim strFirst As String
-        Dim strLast As String
+        Dim strEnteredName As String
+        Dim strStoredName As String
 
         cboContactSelect.Items.Clear()
         cboContactSelectIDs.Items.Clear()
         cboContactSelect.Text = ""
-        strFirst = ""
-        strLast = ""
+        strEnteredName = ""
+        strStoredName = ""
 
         If clearit = True Then
             ClearContacts()
@@ -282,9 +282,9 @@ Partial Public Class ConsultPro
                 ' The entry fields and the row are compared as first, middle and last name joined
                 ' with no separator, so a different split of the same letters still counts as a
                 ' match.
-                strFirst = txtFirstName.Text & txtMiddleInit.Text & txtLastName.Text
-                strLast = objReader("FirstName") & objReader("MiddleInit") & objReader("LastName")
-                If clearit = False And strFirst = strLast Then
+                strEnteredName = txtFirstName.Text & txtMiddleInit.Text & txtLastName.Text
+                strStoredName = objReader("FirstName") & objReader("MiddleInit") & objReader("LastName")
+                If clearit = False And strEnteredName = strStoredName Then
                     lblContactID.Text = objReader("ContactID")
                 End If
             Loop

@@ -287,6 +287,6 @@ Partial Public Class ConsultPro
 #End Region
 
     ' GLOBAL DECLARATIONS
-    Dim strFirstTime As Boolean
+    Dim blnFirstTime As Boolean
 
 End Class
