@@ -63,9 +63,8 @@ Partial Public Class ConsultPro
     Private Sub btnSaveClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveClient.Click
         If ValidateClientInfo() = True Then
             SaveClientInfo()
-            ' Style 4 shows Yes and No buttons; a result of 6 means Yes, which reloads the list
-            ' with False.
-            If MsgBox("The Client has been updated.  Continue working with this Client data?", 4) = 6 Then
+            ' Answering Yes reloads the list with False.
+            If MsgBox("The Client has been updated.  Continue working with this Client data?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 LoadClients(False)
             Else
                 LoadClients(True)
@@ -422,7 +421,7 @@ Partial Public Class ConsultPro
     Private Sub btnSaveProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveProject.Click
         If ValidateProjectInfo() = True Then
             SaveProjectInfo()
-            If MsgBox("The Project has been updated.  Continue working with this Project data?", 4) = 6 Then
+            If MsgBox("The Project has been updated.  Continue working with this Project data?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 LoadProjects(False)
             Else
                 LoadProjects(True)
@@ -580,7 +579,7 @@ Partial Public Class ConsultPro
     Private Sub btnContactSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContactSave.Click
         If ValidateContactInfo() = True Then
             SaveContactInfo()
-            If MsgBox("The Contact has been updated.  Continue working with this Contact data?", 4) = 6 Then
+            If MsgBox("The Contact has been updated.  Continue working with this Contact data?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 LoadContacts(False)
             Else
                 LoadContacts(True)

@@ -257,7 +257,7 @@ Partial Public Class ConsultPro
                     Dim Invoice As New Invoice
                     Dim intrptid As Integer
                     ' When no saved report is selected, the invoice is logged with report ID 0.
-                    If cboSavedReports.SelectedIndex = "-1" Then intrptid = 0 Else intrptid = cboSavedReportsIDs.Items.Item(cboSavedReports.SelectedIndex)
+                    If cboSavedReports.SelectedIndex = -1 Then intrptid = 0 Else intrptid = cboSavedReportsIDs.Items.Item(cboSavedReports.SelectedIndex)
                     ' The invoice name is the file name without ".html".
                     Invoice.AddInvoice(Replace(strfilename, ".html", ""), strfilename, intrptid)
                     MsgBox("Your Invoice has been created.")
