@@ -5,7 +5,7 @@ Public Class Connection
     Public Function OpenConnection() As OleDbConnection
         Dim sconnect As String
         sconnect = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & "ConsultPro.mdb" & ";Jet OLEDB:Database Password=YOUR_DATABASE_PASSWORD"
-        cn.ConnectionString = sconnect.ToString
+        cn.ConnectionString = sconnect
         cn.Open()
         Return cn
     End Function

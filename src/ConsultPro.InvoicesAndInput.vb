@@ -185,7 +185,7 @@ Partial Public Class ConsultPro
                 If FixedOrHourly = "Fixed" Then
                     OutFile.WriteLine("n/a")
                 ElseIf Len(fee) > 0 Then
-                    OutFile.WriteLine(CDec(fee).ToString("c"))
+                    OutFile.WriteLine(fee.ToString("c"))
                 End If
                 OutFile.WriteLine("</span></td>")
                 OutFile.WriteLine("<td><span style='font-size:8.0pt'>")
@@ -505,8 +505,7 @@ Partial Public Class ConsultPro
         ' Hours are redisplayed with two decimals, so "1.5" becomes "1.50". A non-numeric or empty
         ' entry keeps the focus here until it is corrected.
         If IsNumeric(txtBillingHours.Text) And Len(txtBillingHours.Text) > 0 Then
-            Dim tmp As Double = CDbl(txtBillingHours.Text)
-            txtBillingHours.Text = Format(tmp, "0.00")
+            txtBillingHours.Text = Format(CDbl(txtBillingHours.Text), "0.00")
         Else
             MsgBox("Please enter a numeric value for Billing Hours.")
             txtBillingHours.Focus()

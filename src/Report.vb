@@ -180,7 +180,6 @@ Public Class Report
     Public Function RunReport() As OleDbDataReader
         Dim cnn As New OleDbConnection
         Dim cmm As New OleDbCommand
-        Dim rst As OleDbDataReader
 
         Dim cncn As New Connection
 
@@ -194,7 +193,6 @@ Public Class Report
         sQuery = sQuery & " and WorkPerf > DateValue(""" & DateAdd(DateInterval.Day, -1, mStartDate) & """) and WorkPerf < DateValue(""" & DateAdd(DateInterval.Day, 1, mEndDate) & """)"
 
         cmm.CommandText = sQuery
-        rst = cmm.ExecuteReader(CommandBehavior.CloseConnection)
-        RunReport = rst
+        RunReport = cmm.ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 End Class
