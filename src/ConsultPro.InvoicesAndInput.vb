@@ -11,10 +11,9 @@ Partial Public Class ConsultPro
 
     ''' <summary>
     ''' Writes the HTML activity report for the selected reporting client, project and dates to
-    ''' strFileName. It can also mark the listed items as billed or paid, and it returns no
-    ''' value.
+    ''' strFileName. It can also mark the listed items as billed or paid.
     ''' </summary>
-    Private Function GenerateReportFile(ByVal strFileName As String, ByVal Format As String)
+    Private Sub GenerateReportFile(ByVal strFileName As String, ByVal Format As String)
         Dim rpt As New Report
         Dim conn As New OleDbConnection
         Dim oConnection As New Connection
@@ -237,7 +236,7 @@ Partial Public Class ConsultPro
         rs.Close()
         oConnection.CloseConnection()
 
-    End Function
+    End Sub
 
 
     ''' <summary>

@@ -39,7 +39,7 @@ Partial Public Class ConsultPro
         End If
     End Sub
 
-    Public Function LoadSetupInfo()
+    Public Sub LoadSetupInfo()
         Dim objMyCompany As New MyCompany
 
         objMyCompany.GetSetupInfo()
@@ -59,9 +59,9 @@ Partial Public Class ConsultPro
         Catch
         Finally
         End Try
-    End Function
+    End Sub
 
-    Public Function LoadBillingItems(ByVal clearit As Boolean)
+    Public Sub LoadBillingItems(ByVal clearit As Boolean)
         Dim objCnn As New OleDb.OleDbConnection
         Dim objReader As OleDb.OleDbDataReader
         Dim objCommand As New OleDb.OleDbCommand
@@ -108,9 +108,9 @@ Partial Public Class ConsultPro
         ' items reload.
         Call LoadBillingProjects()
         Call LoadBillingUsers()
-    End Function
+    End Sub
 
-    Private Function SaveSetupInfo()
+    Private Sub SaveSetupInfo()
         Dim objMyCompany As New MyCompany
 
         ' Company details are always saved under ID 1, so there is only ever one company record.
@@ -125,7 +125,7 @@ Partial Public Class ConsultPro
         objMyCompany.Logo = txtLogo.Text
         objMyCompany.SaveSetupInfo()
 
-    End Function
+    End Sub
 
     Private Sub ConsultPro_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim objCnn As New OleDb.OleDbConnection
@@ -751,7 +751,7 @@ Partial Public Class ConsultPro
         lblProject.Text = ""
     End Sub
 
-    Private Function LoadClientInfo()
+    Private Sub LoadClientInfo()
         Dim objClient As New Client
         ' The ID list holds the same rows in the same order as the visible list, so the selected
         ' index picks the matching ID. Index 0 is "<new>" with ID 0, and a selection must exist
@@ -774,9 +774,9 @@ Partial Public Class ConsultPro
         txtClientNotes.Text = objClient.Notes
         ClientID.Text = objClient.ClientID
 
-    End Function
+    End Sub
 
-    Private Function LoadBillingInfo()
+    Private Sub LoadBillingInfo()
         Dim objBilling As New Billing
         objBilling.BillingID = cboBilledID.Items(cboBilledItem.SelectedIndex)
 
@@ -807,5 +807,5 @@ Partial Public Class ConsultPro
         chkPaid.Checked = objBilling.Paid
         txtBillingNotes.Text = objBilling.Notes
         lblBilling.Text = objBilling.BillingID
-    End Function
+    End Sub
 End Class

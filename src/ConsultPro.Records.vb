@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Partial Public Class ConsultPro
     Inherits System.Windows.Forms.Form
 
-    Private Function LoadReportInfo()
+    Private Sub LoadReportInfo()
         Dim selectedReport As New Report
 
         ' The IDs combo holds each report's ID at the same index as its name in cboSavedReports,
@@ -49,7 +49,7 @@ Partial Public Class ConsultPro
         cboFormat.Text = selectedReport.Format
 
         lblReportingID.Text = selectedReport.ReportID
-    End Function
+    End Sub
 
     Private Sub cboClients_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboClients.SelectionChangeCommitted
         ' The "<new>" entry clears the form for a new client instead of loading a stored one.
@@ -329,7 +329,7 @@ Partial Public Class ConsultPro
         Return ValidationPassed
     End Function
 
-    Private Function SaveClientInfo()
+    Private Sub SaveClientInfo()
         Dim SavingClient As New Client
         ' An empty ID label leaves ClientID unset, which marks a new client. Convert.ToInt32
         ' throws on text that is not a whole number.
@@ -354,7 +354,7 @@ Partial Public Class ConsultPro
         SavingClient.Notes = txtClientNotes.Text
         SavingClient.SaveClientInfo()
         LoadClients(False)
-    End Function
+    End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If MsgBox("Are you sure you want to delete " & Me.txtClientName.Text & "?", MsgBoxStyle.OKCancel) = MsgBoxResult.OK Then
@@ -373,7 +373,7 @@ Partial Public Class ConsultPro
 
     End Sub
 
-    Private Function LoadProjectInfo()
+    Private Sub LoadProjectInfo()
         Dim SelectedProject As New Project
 
         ' The project ID is read from cboProjectIDs at the selected project's index, so both lists
@@ -416,7 +416,7 @@ Partial Public Class ConsultPro
 
         ' The label keeps the loaded ID. Save and delete read it to decide which record to change.
         lblProject.Text = SelectedProject.ProjectID
-    End Function
+    End Sub
 
     Private Sub btnSaveProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveProject.Click
         If ValidateProjectInfo() = True Then
@@ -433,7 +433,7 @@ Partial Public Class ConsultPro
         End If
     End Sub
 
-    Private Function SaveProjectInfo()
+    Private Sub SaveProjectInfo()
         Dim SavingProject As New Project
 
         If Len(lblProject.Text) > 0 Then
@@ -477,9 +477,9 @@ Partial Public Class ConsultPro
         SavingProject.SaveProjectInfo()
         LoadProjects(False)
 
-    End Function
+    End Sub
 
-    Private Function SaveReportInfo()
+    Private Sub SaveReportInfo()
         Dim ReportingSave As New Report
 
         If Len(lblReportingID.Text) > 0 Then
@@ -511,9 +511,9 @@ Partial Public Class ConsultPro
         ReportingSave.SaveReportInfo()
         LoadReporting()
 
-    End Function
+    End Sub
 
-    Private Function SaveBillingInfo()
+    Private Sub SaveBillingInfo()
         Dim SavingBilling As New Billing
         If Len(lblBilling.Text) > 0 Then
             SavingBilling.BillingID = Convert.ToInt32(Trim(lblBilling.Text))
@@ -540,7 +540,7 @@ Partial Public Class ConsultPro
 
         ' The billed-items list is reloaded with False after each save.
         LoadBillingItems(False)
-    End Function
+    End Sub
 
 
     Private Sub cboProject_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProject.SelectionChangeCommitted
@@ -590,7 +590,7 @@ Partial Public Class ConsultPro
         End If
     End Sub
 
-    Private Function SaveContactInfo()
+    Private Sub SaveContactInfo()
         Dim ContactSave As New Contact
 
         ' An empty ID label means this save creates a new contact rather than updating one.
@@ -627,7 +627,7 @@ Partial Public Class ConsultPro
         End If
         ContactSave.SaveContactInfo()
         LoadContacts(False)
-    End Function
+    End Sub
 
     Private Sub cboContactSelect_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboContactSelect.SelectionChangeCommitted
         If cboContactSelect.SelectedItem = "<new>" Then
@@ -670,7 +670,7 @@ Partial Public Class ConsultPro
         lblContactID.Text = ""
     End Sub
 
-    Private Function LoadContactInfo()
+    Private Sub LoadContactInfo()
 
         Dim SelectedContact As New Contact
 
@@ -712,7 +712,7 @@ Partial Public Class ConsultPro
         End If
         ' The ID label is filled last. Save and delete read it to target this contact.
         lblContactID.Text = SelectedContact.ContactID
-    End Function
+    End Sub
 
     Private Sub btnContactDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContactDelete.Click
         ' Contacts are deleted without a confirmation prompt, as soon as an ID is loaded.

@@ -54,7 +54,7 @@ Partial Public Class ConsultPro
             LoadProjectUsers()
         End If
     End Sub
-    Private Function SaveUserInfo()
+    Private Sub SaveUserInfo()
         Dim login As New User
         ' An empty ID label means the form holds a new consultant, so UserID is left at its
         ' default value.
@@ -71,7 +71,7 @@ Partial Public Class ConsultPro
         login.Notes = txtUserNotes.Text
         login.SaveUserInfo()
         LoadUsers()
-    End Function
+    End Sub
 #End Region
 #Region " Load Icon "
     Public Sub LoadIcon()
